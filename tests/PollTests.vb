@@ -1,0 +1,105 @@
+<Collection("frmMain")>
+Public Class PollTests
+    Private ReadOnly hotel As Hotel
+
+    Public Sub New(hotel As Hotel)
+        Me.hotel = hotel
+    End Sub
+
+    <Fact>
+    Public Sub FirstPollShowsOnlineAndConnected()
+        SetStatus("Online")
+        SaveHotel(hotel)
+        Using form = Start()
+            Assert.True(PumpUntil(Function() form.lblStatusChange.Text = "Online", 5))
+            Assert.Equal({hotel.Url & "status.png", hotel.Url & "status.png", hotel.Url & "status.png"},
+                         {form.picServerStatus.ImageLocation, form.picWebStatus.ImageLocation, form.picMainStatus.ImageLocation})
+            Assert.Equal("Online", ReadStatusTxt())
+            Assert.True(form.OnlineTray.Visible)
+            Assert.False(form.OfflineTray.Visible)
+            Assert.Equal("Connected", form.lblRemoteStatus.Text)
+            Assert.Equal(60000, form.Update1.Interval)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PollKeepsTheLastStatusForOtherTextsAndShowsTheLabelWithoutABottomImage()
+        SaveHotel(hotel)
+        Using form = Start()
+            form.txtRemoteStatusSmall.Text = ""
+            PollWith(form, "Online")
+            Assert.True(form.lblStatusChange.Visible)
+            Assert.False(form.picMainStatus.Visible)
+            form.lblRemoteStatus.Text = "unchanged"
+            PollWith(form, "Offline")
+            Assert.Equal("Offline", form.lblStatusChange.Text)
+            Assert.True(form.OfflineTray.Visible)
+            Assert.False(form.OnlineTray.Visible)
+            Assert.Equal("unchanged", form.lblRemoteStatus.Text)
+            PollWith(form, "Online" & vbLf)
+            Assert.Equal("Offline", form.lblStatusChange.Text)
+            form.txtRemoteStatusSmall.Text = hotel.Url & "status.png"
+            PollWith(form, "Online")
+            Assert.False(form.lblStatusChange.Visible)
+            Assert.True(form.picMainStatus.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GoingOfflineRestartsTheServerAndEachChangeWarns()
+        SaveHotel(hotel)
+        Using form = Start()
+            form.chkAutoRestart.Checked = True
+            Dim balloons As New List(Of String)
+            AddHandler form.OnlineTray.BalloonTipShown, Sub() balloons.Add("online")
+            AddHandler form.OfflineTray.BalloonTipShown, Sub() balloons.Add("offline")
+            PollWith(form, "Online")
+            IO.File.Delete(LogFile)
+            PollWith(form, "Offline")
+            Assert.True(PumpUntil(Function() Logged().Contains("restart.bat"), 5))
+            Refresh(form, "Online")
+            Assert.Equal("Online", form.lblStatusChange.Text)
+            Assert.Equal({"online", "offline", "online"}, balloons)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NoRestartOrBalloonWhenTheirOptionsAreOffAndNoOfflineBalloonWithoutTheTray()
+        SaveHotel(hotel)
+        Using form = Start()
+            Dim balloons As New List(Of String)
+            AddHandler form.OnlineTray.BalloonTipShown, Sub() balloons.Add("online")
+            AddHandler form.OfflineTray.BalloonTipShown, Sub() balloons.Add("offline")
+            form.chkAutoRestart.Checked = False
+            form.chkWarn.Checked = False
+            form.chkTray.Checked = False
+            PollWith(form, "Online")
+            IO.File.Delete(LogFile)
+            PollWith(form, "Offline")
+            Assert.Empty(balloons)
+            form.chkWarn.Checked = True
+            PollWith(form, "Online")
+            PollWith(form, "Offline")
+            Pump(1)
+            Assert.Empty(Logged())
+            Assert.Equal({"online"}, balloons)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RefreshAndTrayUpdatePollWithinASecond()
+        SetStatus("Online")
+        SaveHotel(hotel)
+        Using form = Start()
+            Assert.True(PumpUntil(Function() form.lblStatusChange.Text = "Online", 5))
+            SetStatus("Offline")
+            form.btnRefresh.PerformClick()
+            Assert.Equal(1000, form.Update1.Interval)
+            Assert.True(PumpUntil(Function() form.lblStatusChange.Text = "Offline", 2))
+            SetStatus("Online")
+            form.RestoreToolStripMenuItem.PerformClick()
+            Assert.Equal(1000, form.Update1.Interval)
+            Assert.True(PumpUntil(Function() form.lblStatusChange.Text = "Online", 2))
+        End Using
+    End Sub
+End Class
