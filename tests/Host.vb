@@ -87,6 +87,15 @@ Friend Module Host
         End Using
     End Sub
 
+    ''' <summary>Saves the Database Editor tab with the paths the tests read back.</summary>
+    Friend Sub SaveDatabaseEditor(form As frmMain)
+        form.tabMain.SelectedTab = form.TabPage4
+        form.txtDatabase.Text = "D:\hotel\db\"
+        form.txtServer.Text = "D:\hotel"
+        form.txtDrive.Text = "D:\"
+        form.btnSaveRemote.PerformClick()
+    End Sub
+
     ''' <summary>Pumps messages until the condition holds; False when it did not within the time.</summary>
     Friend Function PumpUntil(condition As Func(Of Boolean), Optional seconds As Integer = 10) As Boolean
         Dim deadline = DateTime.Now.AddSeconds(seconds)

@@ -6,6 +6,14 @@ Public Class PollTests
         Me.hotel = hotel
     End Sub
 
+    ''' <summary>Records each balloon the tray icons show, in order.</summary>
+    Private Shared Function WatchBalloons(form As frmMain) As List(Of String)
+        Dim shown As New List(Of String)
+        AddHandler form.OnlineTray.BalloonTipShown, Sub() shown.Add("online")
+        AddHandler form.OfflineTray.BalloonTipShown, Sub() shown.Add("offline")
+        Return shown
+    End Function
+
     <Fact>
     Public Sub FirstPollShowsOnlineAndConnected()
         SetStatus("Online")
@@ -50,9 +58,7 @@ Public Class PollTests
         SaveHotel(hotel)
         Using form = Start()
             form.chkAutoRestart.Checked = True
-            Dim balloons As New List(Of String)
-            AddHandler form.OnlineTray.BalloonTipShown, Sub() balloons.Add("online")
-            AddHandler form.OfflineTray.BalloonTipShown, Sub() balloons.Add("offline")
+            Dim balloons = WatchBalloons(form)
             PollWith(form, "Online")
             IO.File.Delete(LogFile)
             PollWith(form, "Offline")
@@ -67,9 +73,7 @@ Public Class PollTests
     Public Sub NoRestartOrBalloonWhenTheirOptionsAreOffAndNoOfflineBalloonWithoutTheTray()
         SaveHotel(hotel)
         Using form = Start()
-            Dim balloons As New List(Of String)
-            AddHandler form.OnlineTray.BalloonTipShown, Sub() balloons.Add("online")
-            AddHandler form.OfflineTray.BalloonTipShown, Sub() balloons.Add("offline")
+            Dim balloons = WatchBalloons(form)
             form.chkAutoRestart.Checked = False
             form.chkWarn.Checked = False
             form.chkTray.Checked = False

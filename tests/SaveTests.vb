@@ -62,11 +62,7 @@ Public Class SaveTests
     Public Sub DatabaseEditorSaveWritesTheRegistryAndRemoteIni()
         ClearSettings()
         Using form = Start()
-            form.tabMain.SelectedTab = form.TabPage4
-            form.txtDatabase.Text = "D:\hotel\db\"
-            form.txtServer.Text = "D:\hotel"
-            form.txtDrive.Text = "D:\"
-            form.btnSaveRemote.PerformClick()
+            SaveDatabaseEditor(form)
         End Using
         Assert.Equal({"D:\hotel\db\", "D:\hotel", "D:\"}, {"RemoteDatabase", "RemoteServer", "RemoteDrive"}.Select(AddressOf Setting))
         Assert.Equal("[remote]" & vbCrLf & "remotedatabase=""D:\hotel\db\""" & vbCrLf & "remotelocation=""D:\hotel""" & vbCrLf & "remotedrive=""D:\""",

@@ -39,10 +39,7 @@ Public Class ScriptTests
             form.tabMain.SelectedTab = form.TabPage4
             IO.File.Delete(ini)
             Answering(boxes, AddressOf form.btnLaunch.PerformClick)
-            form.txtDatabase.Text = "D:\hotel\db\"
-            form.txtServer.Text = "D:\hotel"
-            form.txtDrive.Text = "D:\"
-            form.btnSaveRemote.PerformClick()
+            SaveDatabaseEditor(form)
             IO.File.Move(editor, editor & ".away")
             Try
                 Answering(boxes, AddressOf form.btnLaunch.PerformClick)

@@ -31,11 +31,7 @@ Public Class StartTests
             form.chkMinToTray.Checked = False
             form.chkCloseTray.Checked = False
             form.btnSave.PerformClick()
-            form.tabMain.SelectedTab = form.TabPage4
-            form.txtDatabase.Text = "D:\hotel\db\"
-            form.txtServer.Text = "D:\hotel"
-            form.txtDrive.Text = "D:\"
-            form.btnSaveRemote.PerformClick()
+            SaveDatabaseEditor(form)
         End Using
 
         Dim boxes As New List(Of String)
