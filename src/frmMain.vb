@@ -257,16 +257,22 @@ Public Class frmMain
 
             Dim exist As Boolean
             exist = My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\status.txt")
-            If exist = False Then
-                ' DownloadFile will not overwrite by default and throws when the target already
-                ' exists. That is why an existing status.txt is deleted first, and why the delete
-                ' must stay ahead of the second download below.
-                My.Computer.Network.DownloadFile(txtRemotePHPStatus.Text, (My.Application.Info.DirectoryPath & "\status.txt"))
-            End If
-            If exist = True Then
-                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\status.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
-                My.Computer.Network.DownloadFile(txtRemotePHPStatus.Text, (My.Application.Info.DirectoryPath & "\status.txt"))
-            End If
+            Try
+                If exist = False Then
+                    ' DownloadFile will not overwrite by default and throws when the target already
+                    ' exists. That is why an existing status.txt is deleted first, and why the delete
+                    ' must stay ahead of the second download below.
+                    My.Computer.Network.DownloadFile(txtRemotePHPStatus.Text, (My.Application.Info.DirectoryPath & "\status.txt"))
+                End If
+                If exist = True Then
+                    My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\status.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                    My.Computer.Network.DownloadFile(txtRemotePHPStatus.Text, (My.Application.Info.DirectoryPath & "\status.txt"))
+                End If
+            Catch ex As Exception
+                ' An unreachable web site or a wrong status URL skips the rest of this poll, as no
+                ' network does, and the next poll downloads the page again.
+                Exit Sub
+            End Try
             txt = My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath & "\status.txt")
 
             ' Only the exact text "Online" or "Offline" matches. Any trailing newline, space or
@@ -297,7 +303,11 @@ Public Class frmMain
             If txt = "Online" Then
                 Dim ret As Boolean
                 ret = False
-                ret = My.Computer.Network.Ping(servername)
+                Try
+                    ret = My.Computer.Network.Ping(servername)
+                Catch ex As Exception
+                    ' An empty or unknown computer name fails the ping, which reads Not Connected.
+                End Try
                 If ret = True Then
                     lblRemoteStatus.Text = "Connected"
                 Else

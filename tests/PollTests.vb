@@ -27,6 +27,9 @@ Public Class PollTests
             Assert.False(form.OfflineTray.Visible)
             Assert.Equal("Connected", form.lblRemoteStatus.Text)
             Assert.Equal(60000, form.Update1.Interval)
+            form.txtRemoteName.Text = "nohost.invalid"
+            Refresh(form, "Online")
+            Assert.Equal("Not Connected", form.lblRemoteStatus.Text)
         End Using
     End Sub
 
@@ -44,6 +47,11 @@ Public Class PollTests
             Assert.True(form.OfflineTray.Visible)
             Assert.False(form.OnlineTray.Visible)
             Assert.Equal("unchanged", form.lblRemoteStatus.Text)
+            form.txtRemotePHPStatus.Text = hotel.Url & "missing.php"
+            form.btnRefresh.PerformClick()
+            Assert.True(PumpUntil(Function() form.Update1.Interval = 60000, 5))
+            Assert.Equal("Offline", form.lblStatusChange.Text)
+            form.txtRemotePHPStatus.Text = hotel.Url & "status.php"
             PollWith(form, "Online" & vbLf)
             Assert.Equal("Offline", form.lblStatusChange.Text)
             form.txtRemoteStatusSmall.Text = hotel.Url & "status.png"
