@@ -3,8 +3,9 @@ Public Class frmMain
     Private Sub frmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Cancelling the close and minimizing hands control to frmMain_Resize. The form goes to
-        ' the tray only if minimize-to-tray is also on.
-        If chkCloseTray.Checked = True And chkTray.Checked = True Then
+        ' the tray only if minimize-to-tray is also on. Only the user's own close is cancelled, so
+        ' a shutdown or log off still ends the program.
+        If chkCloseTray.Checked = True And chkTray.Checked = True And e.CloseReason = CloseReason.UserClosing Then
             Me.WindowState = FormWindowState.Minimized
             e.Cancel = True
         End If

@@ -6,9 +6,9 @@ Public Class WindowTests
         Me.hotel = hotel
     End Sub
 
-    ''' <summary>A tray icon's clicks come from the desktop's tray; its own On... method raises them the same way.</summary>
-    Private Shared Sub Raise(icon As NotifyIcon, method As String, args As EventArgs)
-        GetType(NotifyIcon).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(icon, {args})
+    ''' <summary>A tray icon's clicks come from the desktop's tray, a shutdown's close from the system; the target's own On... method raises them the same way.</summary>
+    Private Shared Sub Raise(target As Object, method As String, args As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
     End Sub
 
     <Fact>
@@ -59,6 +59,9 @@ Public Class WindowTests
             form.Close()
             Assert.True(PumpUntil(Function() Not form.Visible, 2))
             Assert.False(form.IsDisposed)
+            Dim shutdown As New FormClosingEventArgs(CloseReason.WindowsShutDown, False)
+            Raise(form, "OnFormClosing", shutdown)
+            Assert.False(shutdown.Cancel)
             form.chkCloseTray.Checked = False
             form.Close()
             Assert.True(form.IsDisposed)
