@@ -496,12 +496,14 @@ Public Class frmMain
 
     ''' <summary>
     ''' Assigning Text here raises this handler again. The second pass finds the trailing backslash
-    ''' and stops, so there is no loop. Empty text becomes "\".
+    ''' and stops, so there is no loop. Empty text becomes "\". The caret is put back before the
+    ''' appended backslash, so typing goes on where it was.
     ''' </summary>
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDatabase.TextChanged
         If txtDatabase.Text.EndsWith("\") Then
         Else
             txtDatabase.Text = txtDatabase.Text & "\"
+            txtDatabase.SelectionStart = txtDatabase.Text.Length - 1
         End If
         ' The backslash rule applies because these paths are written into remote.ini for the
         ' database editor.

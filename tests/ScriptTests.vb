@@ -73,6 +73,11 @@ Public Class ScriptTests
 
             form.txtDatabase.Text = "E:\db"
             Assert.Equal("E:\db\", form.txtDatabase.Text)
+            form.txtDatabase.Select(form.txtDatabase.Text.Length, 0)
+            For Each key In "new"
+                form.txtDatabase.SelectedText = key
+            Next
+            Assert.Equal("E:\db\new\", form.txtDatabase.Text)
             Answering(boxes, Sub() form.txtDatabase.Text = "E:/db\")
             Answering(boxes, Sub() form.txtServer.Text = "E:\hotel\")
             Answering(boxes, Sub() form.txtServer.Text = "E:/hotel")
