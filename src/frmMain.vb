@@ -515,23 +515,25 @@ Public Class frmMain
     End Sub
 
     Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
-        folDatabase.ShowDialog()
         ' The appended backslash matches the rule enforced in txtDatabase's TextChanged, which
-        ' then leaves the value alone. If the dialog is cancelled, the previous SelectedPath is
-        ' used.
-        txtDatabase.Text = folDatabase.SelectedPath & "\"
+        ' then leaves the value alone. If the dialog is cancelled, the path stays as it was.
+        If folDatabase.ShowDialog() = DialogResult.OK Then
+            txtDatabase.Text = folDatabase.SelectedPath & "\"
+        End If
     End Sub
 
     Private Sub btnBrowse2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse2.Click
-        folServer.ShowDialog()
         ' The server path is kept without a trailing backslash, unlike the database path.
         ' txtServer_TextChanged warns on it.
-        txtServer.Text = folServer.SelectedPath
+        If folServer.ShowDialog() = DialogResult.OK Then
+            txtServer.Text = folServer.SelectedPath
+        End If
     End Sub
 
     Private Sub btnBrowse3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse3.Click
-        folDrive.ShowDialog()
-        txtDrive.Text = folDrive.SelectedPath
+        If folDrive.ShowDialog() = DialogResult.OK Then
+            txtDrive.Text = folDrive.SelectedPath
+        End If
     End Sub
 
     Private Sub btnSaveRemote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveRemote.Click

@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Starts frmMain as the program does and drives it: pumps its messages, closes the message boxes
-''' and folder dialogs it shows and keeps the boxes' texts. The test run's HOME holds the registry
-''' (see the README); bat\, database.exe and site\ of stubs/ lie beside the program.
+''' it shows and keeps their texts, and answers its folder dialogs with OK. The test run's HOME
+''' holds the registry (see the README); bat\, database.exe and site\ of stubs/ lie beside the
+''' program.
 ''' </summary>
 Friend Module Host
     Friend Const KeyPath As String = "Software\SyleTia Co.\Remote Server Manager"
@@ -45,7 +46,7 @@ Friend Module Host
         Return If(IO.File.Exists(LogFile), IO.File.ReadAllLines(LogFile), {})
     End Function
 
-    ''' <summary>Runs the action; each message box it shows is closed and its text added to boxes.</summary>
+    ''' <summary>Runs the action; each message box it shows is closed and its text added to boxes, each folder dialog answered OK.</summary>
     Friend Sub Answering(boxes As List(Of String), action As Action)
         Dim watcher As New Timer With {.Interval = 50}
         AddHandler watcher.Tick,
@@ -55,7 +56,7 @@ Friend Module Host
                         boxes.Add(open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(open))
                         open.Close()
                     ElseIf open.GetType().Name = "DialogForm" Then
-                        open.DialogResult = DialogResult.Cancel
+                        open.DialogResult = DialogResult.OK
                     End If
                 Next
             End Sub
