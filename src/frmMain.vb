@@ -44,7 +44,7 @@ Public Class frmMain
             ' and the program is started again. Load reads the registry only once.
             Update1.Enabled = False
             btnRefresh.Enabled = False
-            TabPage7.Show()
+            tabMain.SelectedTab = TabPage7
             MsgBox("Please choose the correct settings and restart the manager!", MsgBoxStyle.Information, "Remote Server Manager")
         End If
         If hotelsetup = "True" Then
