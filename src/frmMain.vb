@@ -82,8 +82,10 @@ Public Class frmMain
 
             existSubKey = False
             Try
-                If (My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager") IsNot Nothing) Then
+                Dim subKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager")
+                If (subKey IsNot Nothing) Then
                     existSubKey = True
+                    subKey.Close()
                 End If
 
             Finally
@@ -396,8 +398,10 @@ Public Class frmMain
 
         existSubKey = False
         Try
-            If (My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager") IsNot Nothing) Then
+            Dim subKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager")
+            If (subKey IsNot Nothing) Then
                 existSubKey = True
+                subKey.Close()
             End If
         Finally
             My.Computer.Registry.CurrentUser.Close()
@@ -406,6 +410,7 @@ Public Class frmMain
         If Not existSubKey Then
             Dim registrykey As Microsoft.Win32.RegistryKey
             registrykey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\SyleTia Co.\Remote Server Manager")
+            registrykey.Close()
 
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SyleTia Co.\Remote Server Manager", "AutoRestart", chkAutoRestart.Checked.ToString)
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SyleTia Co.\Remote Server Manager", "Warn", chkWarn.Checked.ToString)
@@ -541,8 +546,10 @@ Public Class frmMain
 
         existSubKey = False
         Try
-            If (My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager") IsNot Nothing) Then
+            Dim subKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager")
+            If (subKey IsNot Nothing) Then
                 existSubKey = True
+                subKey.Close()
             End If
         Finally
             My.Computer.Registry.CurrentUser.Close()
@@ -551,6 +558,7 @@ Public Class frmMain
         If Not existSubKey Then
             Dim registrykey As Microsoft.Win32.RegistryKey
             registrykey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\SyleTia Co.\Remote Server Manager")
+            registrykey.Close()
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SyleTia Co.\Remote Server Manager", "RemoteDatabase", txtDatabase.Text)
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SyleTia Co.\Remote Server Manager", "RemoteServer", txtServer.Text)
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SyleTia Co.\Remote Server Manager", "RemoteDrive", txtDrive.Text)
@@ -617,8 +625,10 @@ Public Class frmMain
 
         existSubKey = False
         Try
-            If (My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager") IsNot Nothing) Then
+            Dim subKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager")
+            If (subKey IsNot Nothing) Then
                 existSubKey = True
+                subKey.Close()
             End If
         Finally
             My.Computer.Registry.CurrentUser.Close()
@@ -627,6 +637,7 @@ Public Class frmMain
         If Not existSubKey Then
             Dim registrykey As Microsoft.Win32.RegistryKey
             registrykey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\SyleTia Co.\Remote Server Manager")
+            registrykey.Close()
 
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SyleTia Co.\Remote Server Manager", "HotelSetUp", "True")
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\SyleTia Co.\Remote Server Manager", "HotelStatusImage", txtRemoteStatusImage.Text)
