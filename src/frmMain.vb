@@ -175,7 +175,7 @@ Public Class frmMain
     ''' End terminates at once without raising FormClosing, so close-to-tray cannot intercept this
     ''' exit.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         End
     End Sub
 
@@ -185,7 +185,7 @@ Public Class frmMain
         System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\bat\shutdown.bat")
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btnRestartServer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRestartServer.Click
         System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\bat\restart.bat")
     End Sub
 
@@ -225,7 +225,7 @@ Public Class frmMain
         System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\bat\textpad.bat")
     End Sub
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub btnOpenDatabase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenDatabase.Click
         System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\bat\database.bat")
     End Sub
 

@@ -15,7 +15,7 @@ Public Class ScriptTests
         ClearSettings()
         Using form = Start()
             Assert.Equal({"backup.bat", "backup_database.bat", "backup_server.bat", "backup_web.bat", "restart.bat", "shutdown.bat"},
-                         Clicking(form, form.TabPage2, form.btnShutdown, form.Button2, form.btnServerBackup, form.btnDatabaseBackup, form.btnWebBackup, form.btnBackup))
+                         Clicking(form, form.TabPage2, form.btnShutdown, form.btnRestartServer, form.btnServerBackup, form.btnDatabaseBackup, form.btnWebBackup, form.btnBackup))
         End Using
     End Sub
 
@@ -24,7 +24,7 @@ Public Class ScriptTests
         ClearSettings()
         Using form = Start()
             Assert.Equal({"config.bat", "database.bat", "textpad.bat"},
-                         Clicking(form, form.TabPage3, form.btnSettings, form.btnTextpad, form.Button3))
+                         Clicking(form, form.TabPage3, form.btnSettings, form.btnTextpad, form.btnOpenDatabase))
             Assert.False(form.btnRun.Enabled Or form.btnHome.Enabled Or form.btnForums.Enabled)
         End Using
     End Sub
