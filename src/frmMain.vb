@@ -472,9 +472,9 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' This menu item is labelled "Update" and forces an early poll the same way Refresh does.
+    ''' Forces an early poll the same way Refresh does.
     ''' </summary>
-    Private Sub RestoreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreToolStripMenuItem.Click
+    Private Sub UpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateToolStripMenuItem.Click
         Update1.Stop()
         Update1.Interval = "1000"
         Update1.Start()
@@ -488,7 +488,7 @@ Public Class frmMain
     ''' Both icons are hidden while the window is shown. The next tick makes one visible again if
     ''' the tray option is on.
     ''' </summary>
-    Private Sub RestoreToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreToolStripMenuItem1.Click
+    Private Sub RestoreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreToolStripMenuItem.Click
         OnlineTray.Visible = False
         OfflineTray.Visible = False
         Me.Show()

@@ -109,7 +109,7 @@ Public Class PollTests
             Assert.Equal(1000, form.Update1.Interval)
             Assert.True(PumpUntil(Function() form.lblStatusChange.Text = "Offline", 2))
             SetStatus("Online")
-            form.RestoreToolStripMenuItem.PerformClick()
+            form.UpdateToolStripMenuItem.PerformClick()
             Assert.Equal(1000, form.Update1.Interval)
             Assert.True(PumpUntil(Function() form.lblStatusChange.Text = "Online", 2))
         End Using

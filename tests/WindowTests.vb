@@ -23,7 +23,7 @@ Public Class WindowTests
             Raise(form.OnlineTray, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
             Assert.True(form.Visible)
             form.btnClose.PerformClick()
-            form.RestoreToolStripMenuItem1.PerformClick()
+            form.RestoreToolStripMenuItem.PerformClick()
             Assert.True(form.Visible)
             Assert.False(form.OnlineTray.Visible Or form.OfflineTray.Visible)
             IO.File.Delete(LogFile)
