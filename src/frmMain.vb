@@ -504,7 +504,7 @@ Public Class frmMain
     ''' and stops, so there is no loop. Empty text becomes "\". The caret is put back before the
     ''' appended backslash, so typing goes on where it was.
     ''' </summary>
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDatabase.TextChanged
+    Private Sub txtDatabase_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDatabase.TextChanged
         If txtDatabase.Text.EndsWith("\") Then
         Else
             txtDatabase.Text = txtDatabase.Text & "\"
