@@ -83,7 +83,7 @@ Public Class frmMain
             existSubKey = False
             Try
                 Dim subKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager")
-                If (subKey IsNot Nothing) Then
+                If subKey IsNot Nothing Then
                     existSubKey = True
                     subKey.Close()
                 End If
@@ -95,7 +95,7 @@ Public Class frmMain
             ' GetValue returns Nothing, not the given default, when the key itself is missing. The
             ' reads are therefore guarded by this check, and the defaults apply only to values
             ' missing inside an existing key.
-            If (existSubKey) Then
+            If existSubKey Then
 
                 Dim GetAutoRestart As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SyleTia Co.\Remote Server Manager", "AutoRestart", "False")
                 Dim GetWarn As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\SyleTia Co.\Remote Server Manager", "Warn", "True")
@@ -112,17 +112,17 @@ Public Class frmMain
                 ' The stored strings go through the usual VB conversions. The Boolean values must
                 ' read "True" or "False". CheckMin must be a number from 1 to 120, otherwise
                 ' assigning it to numMinutes.Value throws.
-                chkAutoRestart.Checked = GetAutoRestart.ToString
-                chkWarn.Checked = GetWarn.ToString
-                numMinutes.Value = GetMin.ToString
-                chkTray.Checked = GetShowTray.ToString
-                chkStartTray.Checked = GetStartTray.ToString
-                chkBalloonClick.Checked = GetBalloonClick.ToString
-                chkMinToTray.Checked = GetMinTray.ToString
-                chkCloseTray.Checked = GetCloseTray.ToString
-                txtDatabase.Text = GetDatabase.ToString
-                txtServer.Text = GetServer.ToString
-                txtDrive.Text = GetDrive.ToString
+                chkAutoRestart.Checked = GetAutoRestart
+                chkWarn.Checked = GetWarn
+                numMinutes.Value = GetMin
+                chkTray.Checked = GetShowTray
+                chkStartTray.Checked = GetStartTray
+                chkBalloonClick.Checked = GetBalloonClick
+                chkMinToTray.Checked = GetMinTray
+                chkCloseTray.Checked = GetCloseTray
+                txtDatabase.Text = GetDatabase
+                txtServer.Text = GetServer
+                txtDrive.Text = GetDrive
             Else
 
             End If
@@ -265,11 +265,11 @@ Public Class frmMain
                     ' DownloadFile will not overwrite by default and throws when the target already
                     ' exists. That is why an existing status.txt is deleted first, and why the delete
                     ' must stay ahead of the second download below.
-                    My.Computer.Network.DownloadFile(txtRemotePHPStatus.Text, (My.Application.Info.DirectoryPath & "\status.txt"))
+                    My.Computer.Network.DownloadFile(txtRemotePHPStatus.Text, My.Application.Info.DirectoryPath & "\status.txt")
                 End If
                 If exist = True Then
                     My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\status.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
-                    My.Computer.Network.DownloadFile(txtRemotePHPStatus.Text, (My.Application.Info.DirectoryPath & "\status.txt"))
+                    My.Computer.Network.DownloadFile(txtRemotePHPStatus.Text, My.Application.Info.DirectoryPath & "\status.txt")
                 End If
             Catch ex As Exception
                 ' An unreachable web site or a wrong status URL skips the rest of this poll, as no
@@ -399,7 +399,7 @@ Public Class frmMain
         existSubKey = False
         Try
             Dim subKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager")
-            If (subKey IsNot Nothing) Then
+            If subKey IsNot Nothing Then
                 existSubKey = True
                 subKey.Close()
             End If
@@ -442,7 +442,7 @@ Public Class frmMain
         ' Restarting the timer at one second forces a poll almost at once. That tick sets the
         ' interval back to the chosen minutes.
         Update1.Stop()
-        Update1.Interval = "1000"
+        Update1.Interval = 1000
         Update1.Start()
     End Sub
 
@@ -476,7 +476,7 @@ Public Class frmMain
     ''' </summary>
     Private Sub UpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateToolStripMenuItem.Click
         Update1.Stop()
-        Update1.Interval = "1000"
+        Update1.Interval = 1000
         Update1.Start()
     End Sub
 
@@ -547,7 +547,7 @@ Public Class frmMain
         existSubKey = False
         Try
             Dim subKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager")
-            If (subKey IsNot Nothing) Then
+            If subKey IsNot Nothing Then
                 existSubKey = True
                 subKey.Close()
             End If
@@ -626,7 +626,7 @@ Public Class frmMain
         existSubKey = False
         Try
             Dim subKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\SyleTia Co.\Remote Server Manager")
-            If (subKey IsNot Nothing) Then
+            If subKey IsNot Nothing Then
                 existSubKey = True
                 subKey.Close()
             End If
