@@ -49,7 +49,6 @@ Public Class frmMain
         End If
         If hotelsetup = "True" Then
 
-            Dim title As String
             Dim existSubKey As Boolean
 
 
@@ -70,11 +69,6 @@ Public Class frmMain
 
             Update1.Start()
 
-            If My.Application.Info.Title <> "" Then
-                title = My.Application.Info.Title
-            Else
-                title = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
-            End If
             LabelProductName.Text = My.Application.Info.ProductName
             LabelVersion.Text = String.Format("Version {0}", My.Application.Info.Version.ToString)
             LabelCopyright.Text = My.Application.Info.Copyright
